@@ -185,7 +185,7 @@ Public Class frmMain
                 Else
                     freModernApps.Activate()
                 End If
-                freModernApps.LsvModernApps.View = SavedView
+                freModernApps.livModernApps.View = SavedView
 
                 freModernApps.livModernApps_SelectedIndexChanged(Nothing, Nothing)
             ElseIf bi Is btiModernSettings Then
@@ -223,13 +223,12 @@ Public Class frmMain
     ''' <param name="e"></param>
     ''' <remarks></remarks>
     Public Sub btiCreateToDesktop_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btiCreateToDesktop.Click, tsmiCreateDesktopShortcut.Click
-        ' This requires an active MDI child with at least one selected item, because
-        ' SelectedItems(0) throws on an empty selection. If the child has more than one ListView,
-        ' the last one wins.
+        ' This requires an active MDI child. With no selected item li stays Nothing and the
+        ' shortcut fails. If the child has more than one ListView, the last one wins.
         Dim li As ListViewItem = Nothing
 
         For Each TmpCtrl As Control In ActiveMdiChild.Controls
-            If TypeOf TmpCtrl Is ListView Then
+            If TypeOf TmpCtrl Is ListView AndAlso DirectCast(TmpCtrl, ListView).SelectedItems.Count > 0 Then
                 li = DirectCast(TmpCtrl, ListView).SelectedItems(0)
             End If
         Next
@@ -352,7 +351,7 @@ Public Class frmMain
         ' Every ListView on the active child gets the launch request.
         For Each TmpCtrl As Control In ActiveMdiChild.Controls
             If TypeOf TmpCtrl Is ListView Then
-                LaunchTool.LaunchSelected(DirectCast(TmpCtrl, ListView))
+                FormHelper.LaunchExistingApp(DirectCast(TmpCtrl, ListView))
             End If
         Next
     End Sub
