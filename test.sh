@@ -15,7 +15,7 @@ status=0
 log=$home/xunit.log
 for dll in tests/*/bin/Debug/net48/*.Tests.dll; do
   HOME=$home windir=$root/stubs/windows PATH=$root/stubs/windows:$PATH MONO_IOMAP=all \
-    xvfb-run -a mono "$runner" "$dll" -parallel none 2>&1 | tee -a "$log"
+    xvfb-run -a mono "$runner" "$dll" -parallel none -noshadow 2>&1 | tee -a "$log"
   [ "${PIPESTATUS[0]}" -eq 0 ] || status=1
 done
 awk '/Total: [0-9]+, Errors/ { gsub(/,/, ""); for (i = 1; i <= NF; i++) { if ($i == "Total:") t += $(i+1); if ($i == "Errors:" || $i == "Failed:") f += $(i+1); if ($i == "Skipped:") s += $(i+1) } }

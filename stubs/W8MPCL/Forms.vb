@@ -19,7 +19,7 @@ Public Class Shortcut
                                           workingDirectory As String, description As String, hotkey As Keys,
                                           windowStyle As ProcessWindowStyle, runAsAdministrator As Boolean) As Boolean
         Try
-            Directory.CreateDirectory(IO.Path.GetDirectoryName(path))
+            Directory.CreateDirectory(IO.Path.GetDirectoryName(path.Replace("\"c, IO.Path.DirectorySeparatorChar)))
             File.WriteAllLines(path, {"[Shortcut]", "Target=" & target, "Arguments=" & arguments,
                                       "IconLocation=" & iconLocation, "IconIndex=" & iconIndex,
                                       "WorkingDirectory=" & workingDirectory, "Description=" & description,
@@ -48,7 +48,7 @@ Public Class PinToTask
         Dim folder = IO.Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData),
                                      "Microsoft", "Internet Explorer", "Quick Launch", "User Pinned", place)
         Directory.CreateDirectory(folder)
-        File.Copy(path, IO.Path.Combine(folder, IO.Path.GetFileName(path)), True)
+        File.Copy(path, IO.Path.Combine(folder, IO.Path.GetFileName(path.Replace("\"c, IO.Path.DirectorySeparatorChar))), True)
         Return True
     End Function
 End Class

@@ -1,5 +1,6 @@
 ''' <summary>Answers the message boxes that an action shows, as a user would.</summary>
 Friend Module Dialogs
+    ''' <summary>Runs action, answers each message box with answer and returns their texts.</summary>
     Function Answering(answer As DialogResult, action As Action) As List(Of String)
         Dim shown As New List(Of String)
         Using t As New Timer With {.Interval = 50}
@@ -7,7 +8,7 @@ Friend Module Dialogs
                 Sub()
                     For Each f In Application.OpenForms.Cast(Of Form)().ToList()
                         If f.GetType().Name = "MessageBoxForm" AndAlso f.Visible Then
-                            shown.Add(f.Text & "|" & CStr(f.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(f)))
+                            shown.Add(CStr(f.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(f)))
                             f.DialogResult = answer
                         End If
                     Next
@@ -16,5 +17,14 @@ Friend Module Dialogs
             action()
         End Using
         Return shown
+    End Function
+
+    ''' <summary>Waits up to ten seconds for a file that another process writes, and returns its text.</summary>
+    Function WaitForText(path As String) As String
+        For i = 1 To 100
+            If File.Exists(path) AndAlso File.ReadAllText(path) <> "" Then Return File.ReadAllText(path)
+            Threading.Thread.Sleep(100)
+        Next
+        Return ""
     End Function
 End Module
