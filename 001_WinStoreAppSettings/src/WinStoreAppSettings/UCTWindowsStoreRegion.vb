@@ -47,7 +47,7 @@ Public Class UCTWindowsStoreRegion
     End Sub
 
     Private Sub BackButton_Click(sender As Object, e As EventArgs) Handles BackButton.Click
-        App.AppInfo.TweakHost.TweakController.CancelWindowsStoreRegion()
+        TweakController.CancelWindowsStoreRegion()
     End Sub
 
     Private Sub RefreshButton_Click(sender As Object, e As EventArgs) Handles RefreshButton.Click
@@ -70,7 +70,7 @@ Public Class UCTWindowsStoreRegion
         Dim SourceFile = Application.StartupPath & "\" & My.Resources.CheckExistURLFile
 
         If Shortcut.CreateShortcut(Command, SourceFile, PublicEnum.EnumActionType.Go.ToString.ToLower & "/?query=" & geoid, "", 0, "", "", Keys.None, ProcessWindowStyle.Normal, False) Then
-            MessageBox.Show(My.Resources.CreateShortCutDesktopSuccesfully, App.AppInfo.Application.Info.Title, MessageBoxButtons.OK, MessageBoxIcon.Information)
+            MessageBox.Show(My.Resources.CreateShortCutDesktopSuccesfully, My.Application.Info.Title, MessageBoxButtons.OK, MessageBoxIcon.Information)
         End If
     End Sub
 
@@ -85,7 +85,7 @@ Public Class UCTWindowsStoreRegion
         If _GeoInfo.ChangeToUS() Then
             ' The refresh runs before the message so the labels already show the new region.
             RefreshButton_Click(Nothing, Nothing)
-            MessageBox.Show(My.Resources.ChangeToUSLocationSuccessfully, App.AppInfo.Application.Info.Title, MessageBoxButtons.OK, MessageBoxIcon.Information)
+            MessageBox.Show(My.Resources.ChangeToUSLocationSuccessfully, My.Application.Info.Title, MessageBoxButtons.OK, MessageBoxIcon.Information)
         End If
 
     End Sub
@@ -99,7 +99,7 @@ Public Class UCTWindowsStoreRegion
         Dim newGeoLocation = CInt(RegionComboBox.SelectedValue)
         If newGeoLocation > 1 AndAlso _GeoInfo.SetLocation(newGeoLocation) Then
             RefreshButton_Click(Nothing, Nothing)
-            MessageBox.Show(My.Resources.ChangeToLocationStoreSuccessfully1 & stName & My.Resources.ChangeToLocationStoreSuccessfully2, App.AppInfo.Application.Info.Title, MessageBoxButtons.OK, MessageBoxIcon.Information)
+            MessageBox.Show(My.Resources.ChangeToLocationStoreSuccessfully1 & stName & My.Resources.ChangeToLocationStoreSuccessfully2, My.Application.Info.Title, MessageBoxButtons.OK, MessageBoxIcon.Information)
         End If
 
     End Sub

@@ -1,9 +1,9 @@
 Namespace WinStoreAppSettings
 Public Class UserControlTweakII
-    Private settings As App.Tweaks.RegistrySettings
+    Private settings As App.RegistrySettings
 
     Sub New()
-        settings = New App.Tweaks.RegistrySettings()
+        settings = New App.RegistrySettings()
         InitializeComponent()
     End Sub
 
@@ -55,7 +55,7 @@ Public Class UserControlTweakII
     End Sub
 
     Private Sub RestoreButton_Click(sender As Object, e As EventArgs) Handles RestoreButton.Click
-        If MessageBox.Show("This option will reset every opion to its defaults. Continue?", App.AppInfo.WSAS.Info.Title, MessageBoxButtons.YesNo, MessageBoxIcon.Question) = Windows.Forms.DialogResult.Yes Then
+        If MessageBox.Show("This option will reset every opion to its defaults. Continue?", My.Application.Info.Title, MessageBoxButtons.YesNo, MessageBoxIcon.Question) = Windows.Forms.DialogResult.Yes Then
             W8MPCL.SetCheckbox.TurnoffAllSwitchButton(Me, False)
             ' Reuses the OK path to save the turned-off switches and offer the restart; it passes
             ' Nothing, so OkButton_Click must not use sender or e.
@@ -64,7 +64,7 @@ Public Class UserControlTweakII
     End Sub
 
     Private Sub BackButton_Click(sender As Object, e As EventArgs) Handles BackButton.Click
-        App.AppInfo.TweakHost.TweakController.CancelTweakIII()
+        TweakController.CancelTweakIII()
     End Sub
 
 End Class
