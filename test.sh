@@ -3,7 +3,7 @@
 set -u
 cd "$(dirname "$0")"
 root=$PWD
-projects="stubs/windows/explorer/explorer.vbproj tests/WindowsUtilities.Tests/WindowsUtilities.Tests.vbproj"
+projects="stubs/windows/explorer/explorer.vbproj tests/WindowsUtilities.Tests/WindowsUtilities.Tests.vbproj tests/App.Tests/App.Tests.vbproj"
 for p in $projects; do
   dotnet build "$p" -nologo -v q || exit 1
 done

@@ -6,10 +6,13 @@ Friend Module Dialogs
         Using t As New Timer With {.Interval = 50}
             AddHandler t.Tick,
                 Sub()
-                    For Each f In Application.OpenForms.Cast(Of Form)().ToList()
+                    For Each f In Application.OpenForms.Cast(Of Form)().Where(Function(o) Not o.IsDisposed).ToList()
                         If f.GetType().Name = "MessageBoxForm" AndAlso f.Visible Then
                             shown.Add(CStr(f.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(f)))
                             f.DialogResult = answer
+                        ElseIf f.Modal AndAlso f.Visible Then
+                            ' A common dialog, such as the folder browser, is confirmed as it stands.
+                            f.DialogResult = DialogResult.OK
                         End If
                     Next
                 End Sub
