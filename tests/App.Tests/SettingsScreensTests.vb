@@ -265,3 +265,13 @@ Public Class SettingsScreensTests
         Assert.Equal("", settings.LocalMachineStringValue)
     End Sub
 End Class
+
+Public Class StartTests
+    <Fact>
+    Public Sub AppStartsWithTheStartWindowAndStaysUp()
+        Using p = Process.Start(New ProcessStartInfo("mono", """" & GetType(TweakHost).Assembly.Location & """") With {.UseShellExecute = False})
+            Assert.False(p.WaitForExit(5000))
+            p.Kill()
+        End Using
+    End Sub
+End Class

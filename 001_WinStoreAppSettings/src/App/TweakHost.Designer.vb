@@ -23,7 +23,7 @@ Partial Class TweakHost
     'Do not modify it using the code editor.
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
-        Me.ButtonPanel = New System.Windows.Forms.FlowLayoutPanel()
+        Me.ButtonPanel = New System.Windows.Forms.Panel()
         Me.WindowsStoreButton = New DevComponents.DotNetBar.ButtonX()
         Me.StartScreenButton = New DevComponents.DotNetBar.ButtonX()
         Me.LockScreenButton = New DevComponents.DotNetBar.ButtonX()
@@ -38,13 +38,12 @@ Partial Class TweakHost
         Me.ButtonPanel.Controls.Add(Me.LockScreenButton)
         Me.ButtonPanel.Controls.Add(Me.StoreRegionButton)
         Me.ButtonPanel.Dock = System.Windows.Forms.DockStyle.Fill
-        Me.ButtonPanel.FlowDirection = System.Windows.Forms.FlowDirection.TopDown
         Me.ButtonPanel.Name = "ButtonPanel"
-        Me.ButtonPanel.Padding = New System.Windows.Forms.Padding(20)
         Me.ButtonPanel.TabIndex = 0
         '
         'WindowsStoreButton
         '
+        Me.WindowsStoreButton.Location = New System.Drawing.Point(254, 120)
         Me.WindowsStoreButton.Name = "WindowsStoreButton"
         Me.WindowsStoreButton.Size = New System.Drawing.Size(260, 40)
         Me.WindowsStoreButton.TabIndex = 0
@@ -52,6 +51,7 @@ Partial Class TweakHost
         '
         'StartScreenButton
         '
+        Me.StartScreenButton.Location = New System.Drawing.Point(254, 180)
         Me.StartScreenButton.Name = "StartScreenButton"
         Me.StartScreenButton.Size = New System.Drawing.Size(260, 40)
         Me.StartScreenButton.TabIndex = 1
@@ -59,6 +59,7 @@ Partial Class TweakHost
         '
         'LockScreenButton
         '
+        Me.LockScreenButton.Location = New System.Drawing.Point(254, 240)
         Me.LockScreenButton.Name = "LockScreenButton"
         Me.LockScreenButton.Size = New System.Drawing.Size(260, 40)
         Me.LockScreenButton.TabIndex = 2
@@ -66,6 +67,7 @@ Partial Class TweakHost
         '
         'StoreRegionButton
         '
+        Me.StoreRegionButton.Location = New System.Drawing.Point(254, 300)
         Me.StoreRegionButton.Name = "StoreRegionButton"
         Me.StoreRegionButton.Size = New System.Drawing.Size(260, 40)
         Me.StoreRegionButton.TabIndex = 3
@@ -73,7 +75,6 @@ Partial Class TweakHost
         '
         'TweakHost
         '
-        Me.AutoSize = True
         Me.ClientSize = New System.Drawing.Size(768, 465)
         Me.Controls.Add(Me.ButtonPanel)
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedSingle
@@ -85,7 +86,7 @@ Partial Class TweakHost
         Me.ResumeLayout(False)
 
     End Sub
-    Friend WithEvents ButtonPanel As System.Windows.Forms.FlowLayoutPanel
+    Friend WithEvents ButtonPanel As System.Windows.Forms.Panel
     Friend WithEvents WindowsStoreButton As DevComponents.DotNetBar.ButtonX
     Friend WithEvents StartScreenButton As DevComponents.DotNetBar.ButtonX
     Friend WithEvents LockScreenButton As DevComponents.DotNetBar.ButtonX

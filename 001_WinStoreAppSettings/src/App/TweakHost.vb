@@ -24,6 +24,7 @@ Public Class TweakHost
         TweakController.Host = Me
         ButtonPanel.Visible = False
         Controls.Add(screen)
+        ClientSize = screen.Size
     End Sub
 
     ''' <summary>Closes the screen shown and brings the buttons back.</summary>
