@@ -11,13 +11,18 @@ done
 # Tests get a home of their own: the desktop, application data, Mono's registry store and settings.
 home=$(mktemp -d)
 runner=$(find ~/.nuget/packages/xunit.runner.console/2.9.3/tools/net472 -name xunit.console.exe)
-status=0
 log=$home/xunit.log
-for dll in tests/*/bin/Debug/net48/*.Tests.dll; do
+run_all() {
   HOME=$home windir=$root/stubs/windows PATH=$root/stubs/windows:$PATH MONO_IOMAP=all \
-    xvfb-run -a mono "$runner" "$dll" -parallel none -noshadow 2>&1 | tee -a "$log"
-  [ "${PIPESTATUS[0]}" -eq 0 ] || status=1
-done
+    xvfb-run -a -s "-screen 0 1024x768x24" bash -c \
+    'status=0; for dll in tests/*/bin/Debug/net48/*.Tests.dll; do mono "$0" "$dll" -parallel none -noshadow || status=1; done; exit $status' \
+    "$runner" >"$log" 2>&1
+}
+run_all
+status=$?
+# A window server that could not be reached is not a test failure: try once more.
+if grep -q "Could not open display" "$log"; then run_all; status=$?; fi
+cat "$log"
 awk '/Total: [0-9]+, Errors/ { gsub(/,/, ""); for (i = 1; i <= NF; i++) { if ($i == "Total:") t += $(i+1); if ($i == "Errors:" || $i == "Failed:") f += $(i+1); if ($i == "Skipped:") s += $(i+1) } }
      END { printf "Tests: %d passed, %d failed, %d skipped\n", t - f - s, f, s }' "$log"
 rm -rf "$home"
