@@ -107,6 +107,7 @@ Public Class frmMain
                 ' The view is reapplied on every click, so a view change made while another
                 ' category was shown also reaches this list.
                 freSystem.lsvSystem.View = SavedView
+                freSystem.livSystem_SelectedIndexChanged(Nothing, Nothing)
 
             ElseIf bi Is btiDevice Then
                 If freDevices Is Nothing Then

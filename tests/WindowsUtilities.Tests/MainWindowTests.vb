@@ -110,6 +110,13 @@ Public Class MainWindowTests
 
         main.btiDevice.PerformClick()
         Assert.All(commands, Sub(c) Assert.True(c.Enabled))
+        ' So does System, which is shown with nothing selected.
+        main.btiSystem.PerformClick()
+        Assert.All(commands, Sub(c) Assert.False(c.Enabled))
+        Assert.All(main.ContextMenuStrip1.Items.Cast(Of ToolStripItem)(), Sub(c) Assert.False(c.Enabled))
+
+        main.btiDevice.PerformClick()
+        Assert.All(commands, Sub(c) Assert.True(c.Enabled))
         li.Selected = False
         Assert.All(commands, Sub(c) Assert.False(c.Enabled))
     End Sub
