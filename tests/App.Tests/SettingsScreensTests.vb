@@ -113,16 +113,20 @@ Public Class SettingsScreensTests
     Public Sub WindowsStoreRestoreTurnsAllOffSetsTheDefaultPathAndSaves()
         settings.LocalMachineDwordSetting = True
         settings.LocalMachineDwordSecondary = True
+        settings.LocalMachineStringValue = "/apps/Store"
         Dim screen = Open(Of UserControlTweakI)(host.WindowsStoreButton)
 
-        Assert.Equal(2, Dialogs.Answering(DialogResult.Yes, Sub() screen.RestoreButton.PerformClick()).Count)
+        ' Here the default folder, whose name is hidden, cannot be made: its error comes before
+        ' the restart prompt, and the stored path stays.
+        Assert.Equal(3, Dialogs.Answering(DialogResult.Yes, Sub() screen.RestoreButton.PerformClick()).Count)
 
         Assert.False(screen.RemoveStoreSwitch.Value)
         Assert.False(screen.EnableWinStoreOnWtgSwitch.Value)
         Assert.True(screen.InstallLocationSwitch.Value)
         Assert.False(settings.LocalMachineDwordSetting)
         Assert.False(settings.LocalMachineDwordSecondary)
-        Assert.Equal(Environment.GetFolderPath(Environment.SpecialFolder.ProgramFiles), settings.LocalMachineStringValue)
+        Assert.Equal(Environment.GetFolderPath(Environment.SpecialFolder.ProgramFiles), screen.WinStoreInstallPathTextBox.Text)
+        Assert.Equal("/apps/Store", settings.LocalMachineStringValue)
     End Sub
 
     <Fact>

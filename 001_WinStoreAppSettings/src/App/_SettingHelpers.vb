@@ -52,9 +52,10 @@ Public Class RegistrySettings
                 ' such as a missing key or denied access, is swallowed and the caller sees no
                 ' error.
                 Try
-                    Registry.LocalMachine.OpenSubKey _
-                    ("SYSTEM\CurrentControlSet\Control\Power", True).DeleteValue _
-                    ("HiberFileSizePercent")
+                    Using key As RegistryKey = Registry.LocalMachine.OpenSubKey _
+                    ("SYSTEM\CurrentControlSet\Control\Power", True)
+                        key.DeleteValue("HiberFileSizePercent")
+                    End Using
                 Catch ex As Exception
 
                 End Try
@@ -250,9 +251,10 @@ Public Class RegistrySettings
     ''' </summary>
     Public Sub DeleteCurrentUserIntValue()
         Try
-            Registry.CurrentUser.OpenSubKey _
-              ("Control Panel\Desktop", True).DeleteValue(
-              "Winstore 3D Rotation", False)
+            Using key As RegistryKey = Registry.CurrentUser.OpenSubKey _
+              ("Control Panel\Desktop", True)
+                key.DeleteValue("Winstore 3D Rotation", False)
+            End Using
         Catch ex As Exception
 
         End Try

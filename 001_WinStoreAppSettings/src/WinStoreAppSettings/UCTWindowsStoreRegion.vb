@@ -37,11 +37,13 @@ Public Class UCTWindowsStoreRegion
             foreBrush = New SolidBrush(Color.Red)
             Dim boldFont As System.Drawing.Font = New System.Drawing.Font(e.Font, System.Drawing.FontStyle.Bold)
             e.Graphics.DrawString(itemText, boldFont, foreBrush, e.Bounds, StringFormat.GenericDefault)
+            boldFont.Dispose()
         Else
 
             foreBrush = New SolidBrush(e.ForeColor)
             e.Graphics.DrawString(itemText, e.Font, foreBrush, e.Bounds, StringFormat.GenericDefault)
         End If
+        foreBrush.Dispose()
 
         e.DrawFocusRectangle()
     End Sub

@@ -58,12 +58,16 @@ Public Class UserControlTweakI
             proc.Start()
 
             ' Pumps UI messages until the repair process exits, so the message below appears only
-            ' afterwards, and also when starting the process fails.
+            ' afterwards. When the process fails to start or throws, its error is shown instead.
             While Not proc.HasExited
                 Application.DoEvents()
             End While
         Catch ex As Exception
-
+            Cursor = Cursors.Default
+            MessageBox.Show(ex.Message, My.Application.Info.Title, MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Return
+        Finally
+            proc?.Dispose()
         End Try
         Cursor = Cursors.Default
 
@@ -86,12 +90,13 @@ Public Class UserControlTweakI
 
                     Try
                         ' The folder is created before its path is saved; if creation throws, the
-                        ' path is still written.
+                        ' error is shown and the path is not written.
                         If Not Directory.Exists(WinStoreInstallPathTextBox.Text) Then Directory.CreateDirectory(WinStoreInstallPathTextBox.Text)
-                    Catch ex As Exception
-                    End Try
 
-                    .LocalMachineStringValue = WinStoreInstallPathTextBox.Text
+                        .LocalMachineStringValue = WinStoreInstallPathTextBox.Text
+                    Catch ex As Exception
+                        MessageBox.Show(ex.Message, My.Application.Info.Title, MessageBoxButtons.OK, MessageBoxIcon.Error)
+                    End Try
                 End If
             End If
         End With
