@@ -258,20 +258,22 @@ Public Class frmMain
             End If
         Next
 
-        If CreateShortcutOnDesktop(li) = True Then
-            ' This path must match the one CreateShortcutOnDesktop builds. For an item "Disk
-            ' Cleanup" it is "<Desktop>\Disk Cleanup.lnk".
-            Dim exefilename As String = Environment.GetFolderPath(Environment.SpecialFolder.Desktop).ToString & "\" & li.Text & ".lnk"
+        ' This path must match the one CreateShortcutOnDesktop builds. For an item "Disk
+        ' Cleanup" it is "<Desktop>\Disk Cleanup.lnk". A shortcut the user already has there is
+        ' kept and put back after pinning.
+        Dim exefilename As String = Environment.GetFolderPath(Environment.SpecialFolder.Desktop).ToString & "\" & li.Text & ".lnk"
+        Dim userShortcut As Byte() = If(System.IO.File.Exists(exefilename), System.IO.File.ReadAllBytes(exefilename), Nothing)
 
+        If CreateShortcutOnDesktop(li) = True Then
             If W8MPCL.PinToTask.PinEXEOrEXELNKToTaskbar(exefilename) = True Then
                 MessageBox.Show("Pin to taskbar successfully", My.Application.Info.Title, MessageBoxButtons.OK, MessageBoxIcon.Information)
             Else
                 MessageBox.Show("Pin to taskbar failed", My.Application.Info.Title, MessageBoxButtons.OK, MessageBoxIcon.Error)
             End If
 
-            ' The desktop shortcut only carries the pin and is deleted whether or not pinning
-            ' succeeded.
-            System.IO.File.Delete(exefilename)
+            ' The desktop shortcut only carries the pin and is deleted, or the user's own put back,
+            ' whether or not pinning succeeded.
+            If userShortcut Is Nothing Then System.IO.File.Delete(exefilename) Else System.IO.File.WriteAllBytes(exefilename, userShortcut)
         End If
     End Sub
 
@@ -290,18 +292,21 @@ Public Class frmMain
             End If
         Next
 
-        If CreateShortcutOnDesktop(li) = True Then
-            ' This path must match the one CreateShortcutOnDesktop builds.
-            Dim exefilename As String = Environment.GetFolderPath(Environment.SpecialFolder.Desktop).ToString & "\" & li.Text & ".lnk"
+        ' This path must match the one CreateShortcutOnDesktop builds. A shortcut the user already
+        ' has there is kept and put back after pinning.
+        Dim exefilename As String = Environment.GetFolderPath(Environment.SpecialFolder.Desktop).ToString & "\" & li.Text & ".lnk"
+        Dim userShortcut As Byte() = If(System.IO.File.Exists(exefilename), System.IO.File.ReadAllBytes(exefilename), Nothing)
 
+        If CreateShortcutOnDesktop(li) = True Then
             If W8MPCL.PinToTask.PinEXEOrEXELNKToStartScreen(exefilename) = True Then
                 MessageBox.Show("Pin to start screen successfully", My.Application.Info.Title, MessageBoxButtons.OK, MessageBoxIcon.Information)
             Else
                 MessageBox.Show("Pin to start screen failed", My.Application.Info.Title, MessageBoxButtons.OK, MessageBoxIcon.Error)
             End If
 
-            ' The desktop shortcut is deleted whether or not pinning succeeded.
-            System.IO.File.Delete(exefilename)
+            ' The desktop shortcut is deleted, or the user's own put back, whether or not pinning
+            ' succeeded.
+            If userShortcut Is Nothing Then System.IO.File.Delete(exefilename) Else System.IO.File.WriteAllBytes(exefilename, userShortcut)
         End If
     End Sub
 #End Region
