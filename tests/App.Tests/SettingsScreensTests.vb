@@ -11,7 +11,7 @@ Public Class SettingsScreensTests
 
     Public Sub New()
         ' The Store is on, so its screen's groups are enabled, unless a test turns it off.
-        settings.LocalMachineDwordSetting = False
+        settings.RemoveStore = False
         host.Show()
     End Sub
 
@@ -45,10 +45,10 @@ Public Class SettingsScreensTests
 
     <Fact>
     Public Sub WindowsStoreScreenShowsTheStoredSettings()
-        settings.LocalMachineDwordSetting = False
-        settings.LocalMachineDwordToggle = True
-        settings.LocalMachineDwordSecondary = True
-        settings.LocalMachineStringValue = "/apps/Store"
+        settings.RemoveStore = False
+        settings.DisableAutoDownload = True
+        settings.EnableWinStoreOnWtg = True
+        settings.WinStoreInstallPath = "/apps/Store"
 
         Dim screen = Open(Of UserControlTweakI)(host.WindowsStoreButton)
 
@@ -63,7 +63,7 @@ Public Class SettingsScreensTests
     <Fact>
     Public Sub WindowsStoreOkWritesTheSettingsAndMakesTheInstallFolder()
         Dim folder = Path.Combine(Path.GetTempPath(), Path.GetRandomFileName(), "WindowsApps")
-        settings.LocalMachineDwordToggle = False
+        settings.DisableAutoDownload = False
         Dim screen = Open(Of UserControlTweakI)(host.WindowsStoreButton)
         screen.DisableAutoDownloadSwitch.Value = True
         screen.EnableWinStoreOnWtgSwitch.Value = False
@@ -72,18 +72,18 @@ Public Class SettingsScreensTests
 
         Assert.Single(Dialogs.Answering(DialogResult.No, Sub() screen.OkButton.PerformClick()))
 
-        Assert.False(settings.LocalMachineDwordSetting)
-        Assert.True(settings.LocalMachineDwordToggle)
-        Assert.False(settings.LocalMachineDwordSecondary)
+        Assert.False(settings.RemoveStore)
+        Assert.True(settings.DisableAutoDownload)
+        Assert.False(settings.EnableWinStoreOnWtg)
         Assert.True(Directory.Exists(folder))
-        Assert.Equal(folder, settings.LocalMachineStringValue)
+        Assert.Equal(folder, settings.WinStoreInstallPath)
     End Sub
 
     <Fact>
     Public Sub WindowsStoreOkWithRemoveStoreOnWritesOnlyThatFlag()
-        settings.LocalMachineDwordSetting = False
-        settings.LocalMachineDwordToggle = False
-        settings.LocalMachineStringValue = "/apps/Store"
+        settings.RemoveStore = False
+        settings.DisableAutoDownload = False
+        settings.WinStoreInstallPath = "/apps/Store"
         Dim screen = Open(Of UserControlTweakI)(host.WindowsStoreButton)
         screen.DisableAutoDownloadSwitch.Value = True
         screen.InstallLocationSwitch.Value = True
@@ -93,9 +93,9 @@ Public Class SettingsScreensTests
 
         Dialogs.Answering(DialogResult.No, Sub() screen.OkButton.PerformClick())
 
-        Assert.True(settings.LocalMachineDwordSetting)
-        Assert.False(settings.LocalMachineDwordToggle)
-        Assert.Equal("/apps/Store", settings.LocalMachineStringValue)
+        Assert.True(settings.RemoveStore)
+        Assert.False(settings.DisableAutoDownload)
+        Assert.Equal("/apps/Store", settings.WinStoreInstallPath)
     End Sub
 
     <Fact>
@@ -111,9 +111,9 @@ Public Class SettingsScreensTests
 
     <Fact>
     Public Sub WindowsStoreRestoreTurnsAllOffSetsTheDefaultPathAndSaves()
-        settings.LocalMachineDwordSetting = True
-        settings.LocalMachineDwordSecondary = True
-        settings.LocalMachineStringValue = "/apps/Store"
+        settings.RemoveStore = True
+        settings.EnableWinStoreOnWtg = True
+        settings.WinStoreInstallPath = "/apps/Store"
         Dim screen = Open(Of UserControlTweakI)(host.WindowsStoreButton)
 
         ' Here the default folder, whose name is hidden, cannot be made: its error comes before
@@ -123,10 +123,10 @@ Public Class SettingsScreensTests
         Assert.False(screen.RemoveStoreSwitch.Value)
         Assert.False(screen.EnableWinStoreOnWtgSwitch.Value)
         Assert.True(screen.InstallLocationSwitch.Value)
-        Assert.False(settings.LocalMachineDwordSetting)
-        Assert.False(settings.LocalMachineDwordSecondary)
+        Assert.False(settings.RemoveStore)
+        Assert.False(settings.EnableWinStoreOnWtg)
         Assert.Equal(Environment.GetFolderPath(Environment.SpecialFolder.ProgramFiles), screen.WinStoreInstallPathTextBox.Text)
-        Assert.Equal("/apps/Store", settings.LocalMachineStringValue)
+        Assert.Equal("/apps/Store", settings.WinStoreInstallPath)
     End Sub
 
     <Fact>
@@ -150,13 +150,13 @@ Public Class SettingsScreensTests
 
     <Fact>
     Public Sub StartScreenShowsTheStoredSettingsAndRowsForTheScreenHeight()
-        settings.CurrentUserDwordToggle = True
-        settings.CurrentUserDwordFourth = True
-        settings.LocalMachineDwordSeventh = True
-        settings.CurrentUserDwordEighth = False
-        settings.CurrentUserDwordSixth = True
-        settings.CurrentUserDwordFifth = False
-        settings.CurrentUserIntValue = 2
+        settings.DesktopBackground = True
+        settings.MakeAllAppsDefault = True
+        settings.NoChangingBackground = True
+        settings.LogOff = False
+        settings.RunAsDifferentUser = True
+        settings.NoUninstall = False
+        settings.RowCount = 2
 
         Dim screen = Open(Of UCTweakStartScreen)(host.StartScreenButton)
 
@@ -174,8 +174,8 @@ Public Class SettingsScreensTests
 
     <Fact>
     Public Sub StartScreenOkWritesRowsOnlyWhileSwitchedOnAndTheGroupOnlyWhileEnabled()
-        settings.CurrentUserIntValue = 2
-        settings.CurrentUserDwordFifth = False
+        settings.RowCount = 2
+        settings.NoUninstall = False
         Dim screen = Open(Of UCTweakStartScreen)(host.StartScreenButton)
         screen.RowCountComboBox.Text = "1"
         screen.NoChangeStartMenuSwitch.Value = True
@@ -184,40 +184,40 @@ Public Class SettingsScreensTests
         screen.LogOffSwitch.Value = True
 
         Dialogs.Answering(DialogResult.No, Sub() screen.OkButton.PerformClick())
-        Assert.Equal(2, settings.CurrentUserIntValue)
-        Assert.False(settings.CurrentUserDwordFifth)
-        Assert.True(settings.CurrentUserDwordEighth)
+        Assert.Equal(2, settings.RowCount)
+        Assert.False(settings.NoUninstall)
+        Assert.True(settings.LogOff)
 
         screen.RowCountSwitch.Value = True
         screen.RowCountComboBox.SelectedItem = "1"
         screen.NoChangeStartMenuSwitch.Value = False
         screen.MakeAllAppsDefaultSwitch.Value = False
         Dialogs.Answering(DialogResult.No, Sub() screen.OkButton.PerformClick())
-        Assert.Equal(1, settings.CurrentUserIntValue)
-        Assert.True(settings.CurrentUserDwordFifth)
+        Assert.Equal(1, settings.RowCount)
+        Assert.True(settings.NoUninstall)
     End Sub
 
     <Fact>
     Public Sub StartScreenRestoreTurnsAllOffAndSaves()
-        settings.CurrentUserDwordToggle = True
-        settings.CurrentUserDwordEighth = True
-        settings.CurrentUserDwordFifth = True
+        settings.DesktopBackground = True
+        settings.LogOff = True
+        settings.NoUninstall = True
         Dim screen = Open(Of UCTweakStartScreen)(host.StartScreenButton)
         screen.NoUninstallSwitch.Value = True
 
         Dialogs.Answering(DialogResult.Yes, Sub() screen.RestoreButton.PerformClick())
 
         Assert.False(screen.DesktopBackgroundSwitch.Value)
-        Assert.False(settings.CurrentUserDwordToggle)
-        Assert.False(settings.CurrentUserDwordEighth)
-        Assert.False(settings.CurrentUserDwordFifth)
+        Assert.False(settings.DesktopBackground)
+        Assert.False(settings.LogOff)
+        Assert.False(settings.NoUninstall)
     End Sub
 
     <Fact>
     Public Sub LockScreenShowsWritesWithTheNoCloseRuleAndRestores()
-        settings.LocalMachineDwordEighth = True
-        settings.LocalMachineDwordFourth = False
-        settings.CurrentUserDwordThird = True
+        settings.TurnoffLockScreen = True
+        settings.ShowHibernateOption = False
+        settings.NoControlPanel = True
         Dim screen = Open(Of UserControlTweakII)(host.LockScreenButton)
         Assert.True(screen.TurnoffLockScreenSwitch.Value)
         Assert.False(screen.LockScreenGroupBox.Enabled)
@@ -227,19 +227,19 @@ Public Class SettingsScreensTests
         screen.ShowHibernateOptionSwitch.Value = True
         screen.ClearTilesOnExitSwitch.Value = True
         Dialogs.Answering(DialogResult.No, Sub() screen.OkButton.PerformClick())
-        Assert.True(settings.LocalMachineDwordThird)
-        Assert.False(settings.LocalMachineDwordFourth)
-        Assert.True(settings.CurrentUserDwordSecondary)
+        Assert.True(settings.NoClose)
+        Assert.False(settings.ShowHibernateOption)
+        Assert.True(settings.ClearTilesOnExit)
 
         screen.NoCloseSwitch.Value = False
         Dialogs.Answering(DialogResult.No, Sub() screen.OkButton.PerformClick())
-        Assert.True(settings.LocalMachineDwordFourth)
+        Assert.True(settings.ShowHibernateOption)
 
         Dialogs.Answering(DialogResult.Yes, Sub() screen.RestoreButton.PerformClick())
         Assert.False(screen.ClearTilesOnExitSwitch.Value)
-        Assert.False(settings.LocalMachineDwordEighth)
-        Assert.False(settings.LocalMachineDwordFourth)
-        Assert.False(settings.CurrentUserDwordThird)
+        Assert.False(settings.TurnoffLockScreen)
+        Assert.False(settings.ShowHibernateOption)
+        Assert.False(settings.NoControlPanel)
     End Sub
 
     <Fact>
@@ -250,23 +250,23 @@ Public Class SettingsScreensTests
             flag.SetValue(settings, False)
             Assert.False(CBool(flag.GetValue(settings)), flag.Name)
         Next
-        settings.CurrentUserIntValue = 4
-        Assert.Equal(4, settings.CurrentUserIntValue)
-        settings.LocalMachineStringValue = "D:\Apps"
-        Assert.Equal("D:\Apps", settings.LocalMachineStringValue)
+        settings.RowCount = 4
+        Assert.Equal(4, settings.RowCount)
+        settings.WinStoreInstallPath = "D:\Apps"
+        Assert.Equal("D:\Apps", settings.WinStoreInstallPath)
     End Sub
 
     <Fact>
     Public Sub MissingValuesReadAsTheirDefaults()
-        settings.DeleteCurrentUserIntValue()
-        Assert.Equal(5, settings.CurrentUserIntValue)
+        settings.DeleteRowCount()
+        Assert.Equal(5, settings.RowCount)
 
         Registry.CurrentUser.DeleteSubKeyTree("Control Panel\Desktop\Winstore 3D Rotation", False)
-        Assert.False(settings.CurrentUserDwordToggle)
+        Assert.False(settings.DesktopBackground)
         Registry.CurrentUser.DeleteSubKeyTree("Software\Microsoft\Windows\CurrentVersion\Policies\Explorer", False)
-        Assert.False(settings.CurrentUserDwordSecondary)
+        Assert.False(settings.ClearTilesOnExit)
         Registry.LocalMachine.DeleteSubKeyTree("SYSTEM\CurrentControlSet\Control\Session Manager\Power\ExcludedPowerStates", False)
-        Assert.Equal("", settings.LocalMachineStringValue)
+        Assert.Equal("", settings.WinStoreInstallPath)
     End Sub
 End Class
 

@@ -12,7 +12,7 @@ Public Class RegistrySettings
 
 #Region "Group"
 
-    Public Property LocalMachineDwordSetting() As Boolean
+    Public Property RemoveStore() As Boolean
     'Enable/Disnable standby(Hibernate) in Start menu
     'Windows Registry Editor Version 5.00
     '[-HKEY_LOCAL_MACHINE\SYSTEM\CurrentControlSet\Control\Session Manager\Power\HibernateEnabled]
@@ -32,7 +32,7 @@ Public Class RegistrySettings
     ''' True only when HiberFileSizePercent reads exactly 2. A missing value gives the default -2,
     ''' so any other number, including one set by hand, reads as False.
     ''' </summary>
-    Public Property LocalMachineDwordToggle() As Boolean
+    Public Property DisableAutoDownload() As Boolean
 
         Get
             If MyClsREG_DWORD.GetRegValue _
@@ -64,7 +64,7 @@ Public Class RegistrySettings
             End If
         End Set
     End Property
-    Public Property LocalMachineDwordSecondary() As Boolean
+    Public Property EnableWinStoreOnWtg() As Boolean
     'Enable/Disnable standby(Sleep,pause) in Start menu
     'Windows Registry Editor Version 5.00
     '[-HKEY_LOCAL_MACHINE\SYSTEM\CurrentControlSet\Control\Session Manager\Power\StandbyEnabled]
@@ -79,7 +79,7 @@ Public Class RegistrySettings
 
         End Set
     End Property
-    Public Property LocalMachineStringValue() As String
+    Public Property WinStoreInstallPath() As String
         Get
             ' Returns an empty string when StandbyState is missing.
             Return MyClsREG_SZ.GetRegValue(Registry.LocalMachine, "SYSTEM\CurrentControlSet\Control\Session Manager\Power\ExcludedPowerStates", "StandbyState", "")
@@ -103,7 +103,7 @@ Public Class RegistrySettings
             End If
         End Set
     End Property
-    Public Property CurrentUserDwordSetting() As Boolean
+    Public Property AssociationActivationMode() As Boolean
     'Enable/Disnable AutoLogOn Setting
     'Windows Registry Editor Version 5.00
     '[HKEY_CURRENT_USER\Software\Microsoft\Windows NT\CurrentVersion\Winlogon]
@@ -115,7 +115,7 @@ Public Class RegistrySettings
             MyClsBlnREG_DWORD.SetRegValue(Registry.CurrentUser, "Software\Microsoft\Windows NT\CurrentVersion\Winlogon", "AutoAdminLogon", value)
         End Set
     End Property
-    Public Property CurrentUserDwordSecondary() As Boolean
+    Public Property ClearTilesOnExit() As Boolean
     'Windows Registry Editor Version 5.00
     '"PreventAutoRun"=dword:00000000
         Get
@@ -125,7 +125,7 @@ Public Class RegistrySettings
             MyClsBlnREG_DWORD.SetRegValue(Registry.CurrentUser, "Software\Microsoft\Windows\CurrentVersion\Policies\Explorer", "PreventAutoRun", value)
         End Set
     End Property
-    Public Property LocalMachineDwordThird() As Boolean
+    Public Property NoClose() As Boolean
     'Enable/Disnable EditionPrevent Setting
     'Windows Registry Editor Version 5.00
 
@@ -138,7 +138,7 @@ Public Class RegistrySettings
             MyClsBlnREG_DWORD.SetRegValue(Registry.LocalMachine, "SYSTEM\CurrentControlSet\Control\Windows", "DisableRegistryTools", value)
         End Set
     End Property
-    Public Property LocalMachineDwordFourth() As Boolean
+    Public Property ShowHibernateOption() As Boolean
     'Enable/Disnable Setting
     'Windows Registry Editor Version 5.00
 
@@ -150,7 +150,7 @@ Public Class RegistrySettings
             MyClsBlnREG_DWORD.SetRegValue(Registry.LocalMachine, "Software\Microsoft\Windows\CurrentVersion\Policies\Explorer", "fDenyTSConnections", value)
         End Set
     End Property
-    Public Property CurrentUserDwordThird() As Boolean
+    Public Property NoControlPanel() As Boolean
     'Disable change user in Start menu
     'Windows Registry Editor Version 5.00
     '[HKEY_CURRENT_USER\Software\Microsoft\Windows\CurrentVersion\Policies\System]
@@ -166,10 +166,10 @@ Public Class RegistrySettings
     ''' Only 219 reads as True. A missing value falls back to 221 and reads as False. The setter
     ''' writes only these two numbers, so they must stay in step with the getter.
     ''' </summary>
-    Public Property CurrentUserDwordToggle() As Boolean
+    Public Property DesktopBackground() As Boolean
 
         Get
-            ' Here "Winstore 3D Rotation" is a subkey holding Start. In CurrentUserIntValue the
+            ' Here "Winstore 3D Rotation" is a subkey holding Start. In RowCount the
             ' same name is a value directly under Control Panel\Desktop.
             If MyClsREG_DWORD.GetRegValue _
             (Registry.CurrentUser, "Control Panel\Desktop\Winstore 3D Rotation", _
@@ -190,7 +190,7 @@ Public Class RegistrySettings
             End If
         End Set
     End Property
-    Public Property CurrentUserDwordFourth() As Boolean
+    Public Property MakeAllAppsDefault() As Boolean
     '[HKEY_CURRENT_USER\Software\Microsoft\Windows\CurrentVersion\Policies\System]
     '"EnableCursorSuppression"=dword:00000001
         Get
@@ -203,7 +203,7 @@ Public Class RegistrySettings
     ''' <summary>
     ''' Returns 5 when the value is missing. Any Integer is written back unchanged.
     ''' </summary>
-    Public Property CurrentUserIntValue As Integer
+    Public Property RowCount As Integer
     '[HKEY_CURRENT_USER\Control Panel\Desktop]
         Get
             Return MyClsREG_DWORD.GetRegValue(Registry.CurrentUser, "Control Panel\Desktop", _
@@ -245,11 +245,11 @@ Public Class RegistrySettings
     End Function
 
     ''' <summary>
-    ''' Removes the value that CurrentUserIntValue reads, so the next read returns its default 5.
+    ''' Removes the value that RowCount reads, so the next read returns its default 5.
     ''' The False argument keeps a missing value from throwing, and other errors, including a
     ''' missing key, are swallowed.
     ''' </summary>
-    Public Sub DeleteCurrentUserIntValue()
+    Public Sub DeleteRowCount()
         Try
             Using key As RegistryKey = Registry.CurrentUser.OpenSubKey _
               ("Control Panel\Desktop", True)
@@ -259,7 +259,7 @@ Public Class RegistrySettings
 
         End Try
     End Sub
-    Public Property CurrentUserDwordFifth() As Boolean
+    Public Property NoUninstall() As Boolean
     '[HKEY_CURRENT_USER\Software\Microsoft\Windows\CurrentVersion\Policies\Explorer]
     '"NoLowDiskSpaceChecks"=dword:00000001
         Get
@@ -269,7 +269,7 @@ Public Class RegistrySettings
             MyClsBlnREG_DWORD.SetRegValue(Registry.CurrentUser, "Software\Microsoft\Windows\CurrentVersion\Policies\Explorer", "NoLowDiskSpaceChecks", value)
         End Set
     End Property
-    Public Property CurrentUserDwordSixth() As Boolean
+    Public Property RunAsDifferentUser() As Boolean
     '"NoInstrumentation"=dword:00000001
         Get
             Return MyClsBlnREG_DWORD.RegIsSeted(Registry.CurrentUser, "Software\Microsoft\Windows\CurrentVersion\Policies\Explorer", "NoInstrumentation")
@@ -278,7 +278,7 @@ Public Class RegistrySettings
             MyClsBlnREG_DWORD.SetRegValue(Registry.CurrentUser, "Software\Microsoft\Windows\CurrentVersion\Policies\Explorer", "NoInstrumentation", value)
         End Set
     End Property
-    Public Property LocalMachineDwordSeventh() As Boolean
+    Public Property NoChangingBackground() As Boolean
         Get
             Return MyClsBlnREG_DWORD.RegIsSeted(Registry.LocalMachine, "SYSTEM\CurrentControlSet\Control\Session Manager", "WallpaperStyle")
         End Get
@@ -287,9 +287,9 @@ Public Class RegistrySettings
         End Set
     End Property
     ''' <summary>
-    ''' Uses the same key and value as CurrentUserDwordFourth, so changing one changes the other.
+    ''' Uses the same key and value as MakeAllAppsDefault, so changing one changes the other.
     ''' </summary>
-    Public Property CurrentUserDwordSeventh() As Boolean
+    Public Property NoChangeStartMenu() As Boolean
         Get
             Return MyClsBlnREG_DWORD.RegIsSeted(Registry.CurrentUser, "Software\Microsoft\Windows\CurrentVersion\Policies\System", "EnableCursorSuppression")
 
@@ -298,7 +298,7 @@ Public Class RegistrySettings
             MyClsBlnREG_DWORD.SetRegValue(Registry.CurrentUser, "Software\Microsoft\Windows\CurrentVersion\Policies\System", "EnableCursorSuppression", value)
         End Set
     End Property
-    Public Property CurrentUserDwordEighth() As Boolean
+    Public Property LogOff() As Boolean
     '"DisableImprovedZoneCheck"=dword:00000001
         Get
             Return MyClsBlnREG_DWORD.RegIsSeted(Registry.CurrentUser, _
@@ -311,7 +311,7 @@ Public Class RegistrySettings
             "DisableImprovedZoneCheck", value)
         End Set
     End Property
-    Public Property LocalMachineDwordEighth() As Boolean
+    Public Property TurnoffLockScreen() As Boolean
     '[HKEY_LOCAL_MACHINE\SYSTEM\CurrentControlSet\Control\Session Manager]
     '"ResourceTimeoutCount"=dword:00000048
         Get
@@ -326,7 +326,7 @@ Public Class RegistrySettings
 
         End Set
     End Property
-    Public Property LocalMachineDwordNinth() As Boolean
+    Public Property DisableChangeLockScreen() As Boolean
         Get
             Return MyClsBlnREG_DWORD.RegIsSeted(Registry.LocalMachine, _
                         "SYSTEM\CurrentControlSet\Control\Session Manager", _

@@ -26,20 +26,20 @@ Public Class UCTweakStartScreen
 
     Private Sub UCTweakStartScreen_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         With m_StartScreen
-            DesktopBackgroundSwitch.Value = .CurrentUserDwordToggle
-            MakeAllAppsDefaultSwitch.Value = .CurrentUserDwordFourth
+            DesktopBackgroundSwitch.Value = .DesktopBackground
+            MakeAllAppsDefaultSwitch.Value = .MakeAllAppsDefault
 
             'FillList
             For i = 1 To .GetScreenSizeLevel()
                 RowCountComboBox.Items.Add(i.ToString)
             Next
-            RowCountComboBox.Text = .CurrentUserIntValue
+            RowCountComboBox.Text = .RowCount
 
-            NoChangingBackgroundSwitch.Value = .LocalMachineDwordSeventh
-            LogOffSwitch.Value = .CurrentUserDwordEighth
-            NoChangeStartMenuSwitch.Value = .CurrentUserDwordSeventh
-            RunAsDifferentUserSwitch.Value = .CurrentUserDwordSixth
-            NoUninstallSwitch.Value = .CurrentUserDwordFifth
+            NoChangingBackgroundSwitch.Value = .NoChangingBackground
+            LogOffSwitch.Value = .LogOff
+            NoChangeStartMenuSwitch.Value = .NoChangeStartMenu
+            RunAsDifferentUserSwitch.Value = .RunAsDifferentUser
+            NoUninstallSwitch.Value = .NoUninstall
         End With
     End Sub
 
@@ -54,22 +54,22 @@ Public Class UCTweakStartScreen
 
     Private Sub OkButton_Click(sender As Object, e As EventArgs) Handles OkButton.Click
         With m_StartScreen
-            .CurrentUserDwordToggle = DesktopBackgroundSwitch.Value
-            .CurrentUserDwordFourth = MakeAllAppsDefaultSwitch.Value
+            .DesktopBackground = DesktopBackgroundSwitch.Value
+            .MakeAllAppsDefault = MakeAllAppsDefaultSwitch.Value
             ' RowCountSwitch is never loaded from settings, so the row count is written only after
             ' the user turns it on. Empty text is skipped because CInt would throw on it.
             If RowCountSwitch.Value AndAlso RowCountComboBox.Text <> "" Then
-                .CurrentUserIntValue = CInt(RowCountComboBox.Text)
+                .RowCount = CInt(RowCountComboBox.Text)
             End If
-            .LocalMachineDwordSeventh = NoChangingBackgroundSwitch.Value
-            .CurrentUserDwordEighth = LogOffSwitch.Value
-            .CurrentUserDwordSeventh = NoChangeStartMenuSwitch.Value
+            .NoChangingBackground = NoChangingBackgroundSwitch.Value
+            .LogOff = LogOffSwitch.Value
+            .NoChangeStartMenu = NoChangeStartMenuSwitch.Value
 
             ' The group is disabled while NoChangeStartMenuSwitch is on, so these two values are
             ' then left as already stored rather than overwritten.
             If NoChangeStartMenuGroup.Enabled Then
-                .CurrentUserDwordFifth = NoUninstallSwitch.Value
-                .CurrentUserDwordSixth = RunAsDifferentUserSwitch.Value
+                .NoUninstall = NoUninstallSwitch.Value
+                .RunAsDifferentUser = RunAsDifferentUserSwitch.Value
             End If
         End With
 

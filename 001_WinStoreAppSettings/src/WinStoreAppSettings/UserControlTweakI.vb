@@ -14,12 +14,12 @@ Public Class UserControlTweakI
     Private Sub UserControlTweakI_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         FixWinStoreLabel.ForeColor = Color.DimGray
         With settings
-            RemoveStoreSwitch.Value = .LocalMachineDwordSetting
-            DisableAutoDownloadSwitch.Value = .LocalMachineDwordToggle
-            EnableWinStoreOnWtgSwitch.Value = .LocalMachineDwordSecondary
+            RemoveStoreSwitch.Value = .RemoveStore
+            DisableAutoDownloadSwitch.Value = .DisableAutoDownload
+            EnableWinStoreOnWtgSwitch.Value = .EnableWinStoreOnWtg
             ' InstallLocationSwitch is not loaded, so it starts off and the location group stays
             ' disabled until the user turns it on.
-            WinStoreInstallPathTextBox.Text = .LocalMachineStringValue
+            WinStoreInstallPathTextBox.Text = .WinStoreInstallPath
         End With
     End Sub
 
@@ -78,13 +78,13 @@ Public Class UserControlTweakI
         Dim ris As DialogResult
 
         With settings
-            .LocalMachineDwordSetting = RemoveStoreSwitch.Value
+            .RemoveStore = RemoveStoreSwitch.Value
 
             ' When the Store is turned off, only that flag is written; the other stored settings
             ' keep their previous values.
             If RemoveStoreSwitch.Value = False Then
-                .LocalMachineDwordToggle = DisableAutoDownloadSwitch.Value
-                .LocalMachineDwordSecondary = EnableWinStoreOnWtgSwitch.Value
+                .DisableAutoDownload = DisableAutoDownloadSwitch.Value
+                .EnableWinStoreOnWtg = EnableWinStoreOnWtgSwitch.Value
 
                 If InstallLocationSwitch.Value = True Then
 
@@ -93,7 +93,7 @@ Public Class UserControlTweakI
                         ' error is shown and the path is not written.
                         If Not Directory.Exists(WinStoreInstallPathTextBox.Text) Then Directory.CreateDirectory(WinStoreInstallPathTextBox.Text)
 
-                        .LocalMachineStringValue = WinStoreInstallPathTextBox.Text
+                        .WinStoreInstallPath = WinStoreInstallPathTextBox.Text
                     Catch ex As Exception
                         MessageBox.Show(ex.Message, My.Application.Info.Title, MessageBoxButtons.OK, MessageBoxIcon.Error)
                     End Try

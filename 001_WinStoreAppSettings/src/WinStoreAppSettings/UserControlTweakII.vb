@@ -9,14 +9,14 @@ Public Class UserControlTweakII
 
     Private Sub UserControlTweakII_Load(sender As Object, e As EventArgs) Handles Me.Load
         With settings
-            TurnoffLockScreenSwitch.Value = .LocalMachineDwordEighth
-            DisableChangeLockScreenSwitch.Value = .LocalMachineDwordNinth
-            NoCloseSwitch.Value = .LocalMachineDwordThird
-            ShowHibernateOptionSwitch.Value = .LocalMachineDwordFourth
+            TurnoffLockScreenSwitch.Value = .TurnoffLockScreen
+            DisableChangeLockScreenSwitch.Value = .DisableChangeLockScreen
+            NoCloseSwitch.Value = .NoClose
+            ShowHibernateOptionSwitch.Value = .ShowHibernateOption
 
-            AssociationActivationModeSwitch.Value = .CurrentUserDwordSetting
-            ClearTilesOnExitSwitch.Value = .CurrentUserDwordSecondary
-            NoControlPanelSwitch.Value = .CurrentUserDwordThird
+            AssociationActivationModeSwitch.Value = .AssociationActivationMode
+            ClearTilesOnExitSwitch.Value = .ClearTilesOnExit
+            NoControlPanelSwitch.Value = .NoControlPanel
         End With
     End Sub
 
@@ -31,18 +31,18 @@ Public Class UserControlTweakII
 
     Private Sub OkButton_Click(sender As Object, e As EventArgs) Handles OkButton.Click
         With settings
-            .LocalMachineDwordEighth = TurnoffLockScreenSwitch.Value
-            .LocalMachineDwordNinth = DisableChangeLockScreenSwitch.Value
-            .LocalMachineDwordThird = NoCloseSwitch.Value
+            .TurnoffLockScreen = TurnoffLockScreenSwitch.Value
+            .DisableChangeLockScreen = DisableChangeLockScreenSwitch.Value
+            .NoClose = NoCloseSwitch.Value
             ' The fourth machine value is written only while its group is enabled, that is, while
             ' NoCloseSwitch is off; otherwise the stored value is left as it was.
             If NoCloseGroupBox.Enabled Then
-                .LocalMachineDwordFourth = ShowHibernateOptionSwitch.Value
+                .ShowHibernateOption = ShowHibernateOptionSwitch.Value
             End If
 
-            .CurrentUserDwordSetting = AssociationActivationModeSwitch.Value
-            .CurrentUserDwordSecondary = ClearTilesOnExitSwitch.Value
-            .CurrentUserDwordThird = NoControlPanelSwitch.Value
+            .AssociationActivationMode = AssociationActivationModeSwitch.Value
+            .ClearTilesOnExit = ClearTilesOnExitSwitch.Value
+            .NoControlPanel = NoControlPanelSwitch.Value
         End With
 
         ' Every value above is already saved before this prompt, so answering No keeps the changes
