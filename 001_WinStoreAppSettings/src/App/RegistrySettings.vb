@@ -1,7 +1,6 @@
 Imports W8MPCL
 Imports Microsoft.Win32
 Namespace App
-Module SettingHelpers
 ''' <summary>
 ''' Each Boolean property reads its flag through RegIsSeted and writes it through SetRegValue on the
 ''' same hive, key and value name. Keep the getter and setter paths identical, or a toggle will not
@@ -346,5 +345,4 @@ Public Class RegistrySettings
 #End Region
 
 End Class
-End Module
 End Namespace
