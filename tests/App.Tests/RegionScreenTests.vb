@@ -57,7 +57,7 @@ Public Class RegionScreenTests
 
         Dim shown = Dialogs.Answering(DialogResult.OK, Sub() screen.ApplyButton.PerformClick())
 
-        Assert.Equal(122, geo.GetCurentGeoID())
+        Assert.Equal(122, geo.GetCurrentGeoID())
         Assert.EndsWith("Japan", screen.CurrentLocationLabel.Text)
         Assert.Contains("Japan", Assert.Single(shown))
     End Sub
@@ -66,14 +66,14 @@ Public Class RegionScreenTests
     Public Sub ApplyWithNothingChosenAppliesNothing()
         screen.RegionComboBox.SelectedIndex = -1
         Assert.Empty(Dialogs.Answering(DialogResult.OK, Sub() screen.ApplyButton.PerformClick()))
-        Assert.Equal(Vietnam, geo.GetCurentGeoID())
+        Assert.Equal(Vietnam, geo.GetCurrentGeoID())
         Assert.False(geo.SetLocation(999))
     End Sub
 
     <Fact>
     Public Sub ConvertToUSMakesTheUnitedStatesTheLocation()
         Assert.Single(Dialogs.Answering(DialogResult.OK, Sub() screen.ConvertToUSButton.PerformClick()))
-        Assert.Equal(244, geo.GetCurentGeoID())
+        Assert.Equal(244, geo.GetCurrentGeoID())
         Assert.EndsWith("United States", screen.CurrentLocationLabel.Text)
     End Sub
 

@@ -69,16 +69,16 @@ Public Class GeoLocationInfo
 
 #Region "Return Human readable Geolocalition translation"
     ''' <summary>
-    ''' Returns the name for info type 8, the same number as GeoFriendlyName, in the user's default
-    ''' language. A name that does not fit in 50 characters makes GetGeoInfo fail and leaves the
-    ''' builder empty, so "" comes back, just as on an exception.
+    ''' Returns the GeoFriendlyName of a location in the user's default language. A name that does
+    ''' not fit in 50 characters makes GetGeoInfo fail and leaves the builder empty, so ""
+    ''' comes back, just as on an exception.
     ''' </summary>
     Private Function HumanReadable(ByVal TargetGeoID As Integer) As String
         Try
             Dim Langid As Integer = GetUserDefaultLCID()
             Dim CountryName As _
                 New System.Text.StringBuilder(50)
-            GetGeoInfo(TargetGeoID, 8, CountryName, CountryName.Capacity, Langid)
+            GetGeoInfo(TargetGeoID, GeoFriendlyName, CountryName, CountryName.Capacity, Langid)
 
             Return CountryName.ToString()
         Catch ex As Exception
@@ -160,7 +160,7 @@ Public Class GeoLocationInfo
 
 
 #Region "Get Current Geolocation"
-    Public Function GetCurentGeoLocation() As String
+    Public Function GetCurrentGeoLocation() As String
         Try
             Dim Geolc As Integer = _
                 GetUserGeoID(NationValue)
@@ -169,7 +169,7 @@ Public Class GeoLocationInfo
 
             Dim CountryName As _
            New System.Text.StringBuilder(50)
-            GetGeoInfo(Geolc, 8, CountryName, CountryName.Capacity, Langid)
+            GetGeoInfo(Geolc, GeoFriendlyName, CountryName, CountryName.Capacity, Langid)
 
 
             Return CountryName.ToString()
@@ -181,11 +181,9 @@ Public Class GeoLocationInfo
     ''' <summary>
     ''' Returns 0 only if the call throws.
     ''' </summary>
-    Public Function GetCurentGeoID() As Integer
+    Public Function GetCurrentGeoID() As Integer
         Try
-            Dim Geolc As Integer = _
-                GetUserGeoID(NationValue)
-            Return Geolc
+            Return GetUserGeoID(NationValue)
         Catch ex As Exception
 
         End Try

@@ -60,13 +60,13 @@ Public Class UCTWindowsStoreRegion
 
         _GeoInfo = New GeoLocationInfo(RegionComboBox)
         _GeoInfo.GetAllGeoLocations()
-        _CurrentGeoLocation = _GeoInfo.GetCurentGeoLocation()
+        _CurrentGeoLocation = _GeoInfo.GetCurrentGeoLocation()
         CurrentLocationLabel.Text = My.Resources.WindowsStoreCurrentGeoLocationRegion & _CurrentGeoLocation
         ConvertToCurrentStoreLink.Text = My.Resources.ConvertToCurrentLocationStore1 & _CurrentGeoLocation & My.Resources.ConvertToCurrentLocationStore2
     End Sub
 
     Private Sub ConvertToCurrentStoreLink_LinkClicked(sender As Object, e As LinkLabelLinkClickedEventArgs) Handles ConvertToCurrentStoreLink.LinkClicked
-        Dim geoid = _GeoInfo.GetCurentGeoID()
+        Dim geoid = _GeoInfo.GetCurrentGeoID()
 
         Dim Command = Environment.GetFolderPath(Environment.SpecialFolder.Desktop) & "\" & _CurrentGeoLocation & ".url"
         Dim SourceFile = Application.StartupPath & "\" & My.Resources.CheckExistURLFile
