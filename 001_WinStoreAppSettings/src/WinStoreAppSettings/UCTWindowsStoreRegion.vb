@@ -68,19 +68,19 @@ Public Class UCTWindowsStoreRegion
     Private Sub ConvertToCurrentStoreLink_LinkClicked(sender As Object, e As LinkLabelLinkClickedEventArgs) Handles ConvertToCurrentStoreLink.LinkClicked
         Dim geoid = _GeoInfo.GetCurrentGeoID()
 
-        Dim Command = Environment.GetFolderPath(Environment.SpecialFolder.Desktop) & "\" & _CurrentGeoLocation & ".url"
+        Dim shortcutFile = Environment.GetFolderPath(Environment.SpecialFolder.Desktop) & "\" & _CurrentGeoLocation & ".url"
         Dim SourceFile = Application.StartupPath & "\" & My.Resources.CheckExistURLFile
 
-        If Shortcut.CreateShortcut(Command, SourceFile, PublicEnum.EnumActionType.Go.ToString.ToLower & "/?query=" & geoid, "", 0, "", "", Keys.None, ProcessWindowStyle.Normal, False) Then
+        If Shortcut.CreateShortcut(shortcutFile, SourceFile, PublicEnum.EnumActionType.Go.ToString.ToLower & "/?query=" & geoid, "", 0, "", "", Keys.None, ProcessWindowStyle.Normal, False) Then
             MessageBox.Show(My.Resources.CreateShortCutDesktopSuccesfully, My.Application.Info.Title, MessageBoxButtons.OK, MessageBoxIcon.Information)
         End If
     End Sub
 
     Private Sub OpenWindowsStoreButton_Click(sender As Object, e As EventArgs) Handles OpenWindowsStoreButton.Click
-        Dim psi As New Diagnostics.Process
-        psi.StartInfo.FileName = Environment.ExpandEnvironmentVariables(My.Resources.WindowsStoreCommandName)
-        psi.StartInfo.Arguments = My.Resources.WindowsStoreCommandParams
-        psi.Start()
+        Dim storeProcess As New Diagnostics.Process
+        storeProcess.StartInfo.FileName = Environment.ExpandEnvironmentVariables(My.Resources.WindowsStoreCommandName)
+        storeProcess.StartInfo.Arguments = My.Resources.WindowsStoreCommandParams
+        storeProcess.Start()
     End Sub
 
     Private Sub ConvertToUSButton_Click(sender As Object, e As EventArgs) Handles ConvertToUSButton.Click

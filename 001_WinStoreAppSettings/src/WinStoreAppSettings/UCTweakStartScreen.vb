@@ -9,14 +9,14 @@ Public Class UCTweakStartScreen
     ' // CLASS VARIABLES
     ' //
 
-    Private m_StartScreen As RegistrySettings
+    Private m_Settings As RegistrySettings
 
     ' //
     ' // CLASS INITIALIZATION
     ' //
 
     Public Sub New()
-        m_StartScreen = New RegistrySettings
+        m_Settings = New RegistrySettings
         InitializeComponent()
     End Sub
 
@@ -25,7 +25,7 @@ Public Class UCTweakStartScreen
     ' //
 
     Private Sub UCTweakStartScreen_Load(sender As Object, e As EventArgs) Handles MyBase.Load
-        With m_StartScreen
+        With m_Settings
             DesktopBackgroundSwitch.Value = .DesktopBackground
             MakeAllAppsDefaultSwitch.Value = .MakeAllAppsDefault
 
@@ -53,7 +53,7 @@ Public Class UCTweakStartScreen
     End Sub
 
     Private Sub OkButton_Click(sender As Object, e As EventArgs) Handles OkButton.Click
-        With m_StartScreen
+        With m_Settings
             .DesktopBackground = DesktopBackgroundSwitch.Value
             .MakeAllAppsDefault = MakeAllAppsDefaultSwitch.Value
             ' RowCountSwitch is never loaded from settings, so the row count is written only after

@@ -75,7 +75,7 @@ Public Class UserControlTweakI
     End Sub
 
     Private Sub OkButton_Click(sender As Object, e As EventArgs) Handles OkButton.Click
-        Dim ris As DialogResult
+        Dim answer As DialogResult
 
         With settings
             .RemoveStore = RemoveStoreSwitch.Value
@@ -102,18 +102,18 @@ Public Class UserControlTweakI
         End With
 
 
-        ris = MessageBox.Show(ResourceStrings2.GetString(10099), ResourceStrings2.GetString(10371), MessageBoxButtons.YesNo, MessageBoxIcon.Question)
-        If ris = DialogResult.Yes Then
+        answer = MessageBox.Show(ResourceStrings2.GetString(10099), ResourceStrings2.GetString(10371), MessageBoxButtons.YesNo, MessageBoxIcon.Question)
+        If answer = DialogResult.Yes Then
             RefreshSettings.RestartExplorer()
         End If
 
     End Sub
 
     Private Sub RestoreButton_Click(sender As Object, e As EventArgs) Handles RestoreButton.Click
-        Dim rit As DialogResult
+        Dim answer As DialogResult
 
-        rit = MessageBox.Show(ResourceStrings2.GetString(10388), My.Application.Info.Title, MessageBoxButtons.YesNo, MessageBoxIcon.Question)
-        If rit = DialogResult.Yes Then
+        answer = MessageBox.Show(ResourceStrings2.GetString(10388), My.Application.Info.Title, MessageBoxButtons.YesNo, MessageBoxIcon.Question)
+        If answer = DialogResult.Yes Then
             SetCheckbox.TurnoffAllSwitchButton(Me, False)
             WinStoreInstallPathTextBox.Text = Environment.GetFolderPath(Environment.SpecialFolder.ProgramFiles) & ResourceStrings2.GetString(9718)
             ' This must be True, or OkButton_Click skips writing the install path.
