@@ -221,7 +221,7 @@ Public Class RegistrySettings
         Const DEF As Integer = 6
         Try
             Dim ScreenSize As Integer = _
-                CInt(System.Windows.Forms.Screen.PrimaryScreen.Bounds.Height.ToString)
+                System.Windows.Forms.Screen.PrimaryScreen.Bounds.Height
             ' The branches cover every height, so the final return is reached only when reading
             ' the screen throws.
             If ScreenSize > 900 Then
