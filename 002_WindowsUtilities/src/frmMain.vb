@@ -87,7 +87,7 @@ Public Class frmMain
             ' Exactly one category stays checked. btiList_Click relies on this to find the current
             ' category again.
             For Each ButtonItem As ButtonItem In ItemPanel1.Items
-                If ButtonItem Is DirectCast(sender, ButtonItem) Then
+                If ButtonItem Is bi Then
                     ButtonItem.Checked = True
                 Else
                     ButtonItem.Checked = False
@@ -261,11 +261,11 @@ Public Class frmMain
         ' This path must match the one CreateShortcutOnDesktop builds. For an item "Disk
         ' Cleanup" it is "<Desktop>\Disk Cleanup.lnk". A shortcut the user already has there is
         ' kept and put back after pinning.
-        Dim exefilename As String = Environment.GetFolderPath(Environment.SpecialFolder.Desktop).ToString & "\" & li.Text & ".lnk"
-        Dim userShortcut As Byte() = If(System.IO.File.Exists(exefilename), System.IO.File.ReadAllBytes(exefilename), Nothing)
+        Dim shortcutFile As String = Environment.GetFolderPath(Environment.SpecialFolder.Desktop) & "\" & li.Text & ".lnk"
+        Dim userShortcut As Byte() = If(System.IO.File.Exists(shortcutFile), System.IO.File.ReadAllBytes(shortcutFile), Nothing)
 
         If CreateShortcutOnDesktop(li) = True Then
-            If W8MPCL.PinToTask.PinEXEOrEXELNKToTaskbar(exefilename) = True Then
+            If W8MPCL.PinToTask.PinEXEOrEXELNKToTaskbar(shortcutFile) = True Then
                 MessageBox.Show("Pin to taskbar successfully", My.Application.Info.Title, MessageBoxButtons.OK, MessageBoxIcon.Information)
             Else
                 MessageBox.Show("Pin to taskbar failed", My.Application.Info.Title, MessageBoxButtons.OK, MessageBoxIcon.Error)
@@ -273,7 +273,7 @@ Public Class frmMain
 
             ' The desktop shortcut only carries the pin and is deleted, or the user's own put back,
             ' whether or not pinning succeeded.
-            If userShortcut Is Nothing Then System.IO.File.Delete(exefilename) Else System.IO.File.WriteAllBytes(exefilename, userShortcut)
+            If userShortcut Is Nothing Then System.IO.File.Delete(shortcutFile) Else System.IO.File.WriteAllBytes(shortcutFile, userShortcut)
         End If
     End Sub
 
@@ -294,11 +294,11 @@ Public Class frmMain
 
         ' This path must match the one CreateShortcutOnDesktop builds. A shortcut the user already
         ' has there is kept and put back after pinning.
-        Dim exefilename As String = Environment.GetFolderPath(Environment.SpecialFolder.Desktop).ToString & "\" & li.Text & ".lnk"
-        Dim userShortcut As Byte() = If(System.IO.File.Exists(exefilename), System.IO.File.ReadAllBytes(exefilename), Nothing)
+        Dim shortcutFile As String = Environment.GetFolderPath(Environment.SpecialFolder.Desktop) & "\" & li.Text & ".lnk"
+        Dim userShortcut As Byte() = If(System.IO.File.Exists(shortcutFile), System.IO.File.ReadAllBytes(shortcutFile), Nothing)
 
         If CreateShortcutOnDesktop(li) = True Then
-            If W8MPCL.PinToTask.PinEXEOrEXELNKToStartScreen(exefilename) = True Then
+            If W8MPCL.PinToTask.PinEXEOrEXELNKToStartScreen(shortcutFile) = True Then
                 MessageBox.Show("Pin to start screen successfully", My.Application.Info.Title, MessageBoxButtons.OK, MessageBoxIcon.Information)
             Else
                 MessageBox.Show("Pin to start screen failed", My.Application.Info.Title, MessageBoxButtons.OK, MessageBoxIcon.Error)
@@ -306,7 +306,7 @@ Public Class frmMain
 
             ' The desktop shortcut is deleted, or the user's own put back, whether or not pinning
             ' succeeded.
-            If userShortcut Is Nothing Then System.IO.File.Delete(exefilename) Else System.IO.File.WriteAllBytes(exefilename, userShortcut)
+            If userShortcut Is Nothing Then System.IO.File.Delete(shortcutFile) Else System.IO.File.WriteAllBytes(shortcutFile, userShortcut)
         End If
     End Sub
 #End Region
@@ -325,16 +325,16 @@ Public Class frmMain
         Me.Cursor = Cursors.WaitCursor
         Try
             ' The shortcut is named after the item text and placed directly on the desktop.
-            Dim exefilename As String = Environment.GetFolderPath(Environment.SpecialFolder.Desktop).ToString & "\" & li.Text & ".lnk"
+            Dim shortcutFile As String = Environment.GetFolderPath(Environment.SpecialFolder.Desktop) & "\" & li.Text & ".lnk"
 
             ' When subitem 4 is empty, subitem 1 is passed in its place. Subitems 1, 2 and 5 are
             ' always passed.
             If Not li.SubItems(4).Text = "" Then
                 ' The Run As Administrator check box is applied to every shortcut made here,
                 ' including those created only for pinning.
-                Blnresult = W8MPCL.Shortcut.CreateShortcut(exefilename, li.SubItems(1).Text, li.SubItems(2).Text, li.SubItems(4).Text, li.SubItems(5).Text, "", "", Keys.None, ProcessWindowStyle.Normal, CBIRunAsAdministrator.Checked)
+                Blnresult = W8MPCL.Shortcut.CreateShortcut(shortcutFile, li.SubItems(1).Text, li.SubItems(2).Text, li.SubItems(4).Text, li.SubItems(5).Text, "", "", Keys.None, ProcessWindowStyle.Normal, CBIRunAsAdministrator.Checked)
             Else
-                Blnresult = W8MPCL.Shortcut.CreateShortcut(exefilename, li.SubItems(1).Text, li.SubItems(2).Text, li.SubItems(1).Text, li.SubItems(5).Text, "", "", Keys.None, ProcessWindowStyle.Normal, CBIRunAsAdministrator.Checked)
+                Blnresult = W8MPCL.Shortcut.CreateShortcut(shortcutFile, li.SubItems(1).Text, li.SubItems(2).Text, li.SubItems(1).Text, li.SubItems(5).Text, "", "", Keys.None, ProcessWindowStyle.Normal, CBIRunAsAdministrator.Checked)
             End If
         Catch ex As Exception
 
