@@ -54,7 +54,7 @@ Module FormHelper
     End Sub
 
     ''' <summary>Enables frmMain's item commands and context menu exactly while the list has a selected item.</summary>
-    Public Sub CheckForCustomIcon(ByVal list As ListView)
+    Public Sub UpdateItemCommands(ByVal list As ListView)
         Dim main As frmMain = TryCast(list.FindForm().MdiParent, frmMain)
         If main Is Nothing Then Return
 

@@ -14,6 +14,6 @@ Public Class frmDevices
     End Sub
 
     Public Sub livDevice_SelectedIndexChanged(sender As Object, e As EventArgs) Handles LsvDevice.SelectedIndexChanged
-        FormHelper.CheckForCustomIcon(LsvDevice)
+        FormHelper.UpdateItemCommands(LsvDevice)
     End Sub
 End Class

@@ -15,6 +15,6 @@ Public Class frmDisk
     End Sub
 
     Public Sub livDisk_SelectedIndexChanged(sender As Object, e As EventArgs) Handles LsvDisk.SelectedIndexChanged
-        FormHelper.CheckForCustomIcon(LsvDisk)
+        FormHelper.UpdateItemCommands(LsvDisk)
     End Sub
 End Class

@@ -15,6 +15,6 @@ Public Class frmFile
     End Sub
 
     Public Sub livFile_SelectedIndexChanged(sender As Object, e As EventArgs) Handles LsvFile.SelectedIndexChanged
-        FormHelper.CheckForCustomIcon(LsvFile)
+        FormHelper.UpdateItemCommands(LsvFile)
     End Sub
 End Class

@@ -61,9 +61,9 @@ Public Class frmModernApps
 
 	''' <summary>
 	''' This event also fires when an item is deselected, including between deselecting one item and
-	''' selecting another, so the check can run with no item selected.
+	''' selecting another, so the update can run with no item selected.
 	''' </summary>
 	Public Sub livModernApps_SelectedIndexChanged(sender As Object, e As EventArgs) Handles livModernApps.SelectedIndexChanged
-		FormHelper.CheckForCustomIcon(livModernApps)
+		FormHelper.UpdateItemCommands(livModernApps)
 	End Sub
 End Class

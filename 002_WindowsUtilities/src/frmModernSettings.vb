@@ -14,6 +14,6 @@ Public Class frmModernSettings
     End Sub
 
     Public Sub livModernSettings_SelectedIndexChanged(sender As Object, e As EventArgs) Handles LsvModernSettings.SelectedIndexChanged
-        FormHelper.CheckForCustomIcon(LsvModernSettings)
+        FormHelper.UpdateItemCommands(LsvModernSettings)
     End Sub
 End Class

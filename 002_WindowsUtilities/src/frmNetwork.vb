@@ -14,6 +14,6 @@ Public Class frmNetwork
     End Sub
 
     Public Sub livNetwork_SelectedIndexChanged(sender As Object, e As EventArgs) Handles LsvNetwork.SelectedIndexChanged
-        FormHelper.CheckForCustomIcon(LsvNetwork)
+        FormHelper.UpdateItemCommands(LsvNetwork)
     End Sub
 End Class

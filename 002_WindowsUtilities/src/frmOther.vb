@@ -15,6 +15,6 @@ Public Class frmOther
     End Sub
 
     Public Sub livOther_SelectedIndexChanged(sender As Object, e As EventArgs) Handles LsvOther.SelectedIndexChanged
-        FormHelper.CheckForCustomIcon(LsvOther)
+        FormHelper.UpdateItemCommands(LsvOther)
     End Sub
 End Class

@@ -15,6 +15,6 @@ Public Class frmSecurity
     End Sub
 
     Public Sub livSecurity_SelectedIndexChanged(sender As Object, e As EventArgs) Handles LsvSecurity.SelectedIndexChanged
-        FormHelper.CheckForCustomIcon(LsvSecurity)
+        FormHelper.UpdateItemCommands(LsvSecurity)
     End Sub
 End Class

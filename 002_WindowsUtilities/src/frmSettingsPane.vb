@@ -14,6 +14,6 @@ Public Class frmSettingsPane
     End Sub
 
     Public Sub livSettingsPane_SelectedIndexChanged(sender As Object, e As EventArgs) Handles LsvSettingsPane.SelectedIndexChanged
-        FormHelper.CheckForCustomIcon(LsvSettingsPane)
+        FormHelper.UpdateItemCommands(LsvSettingsPane)
     End Sub
 End Class

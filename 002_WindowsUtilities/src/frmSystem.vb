@@ -15,6 +15,6 @@ Public Class frmSystem
     End Sub
 
     Public Sub livSystem_SelectedIndexChanged(sender As Object, e As EventArgs) Handles lsvSystem.SelectedIndexChanged
-        FormHelper.CheckForCustomIcon(lsvSystem)
+        FormHelper.UpdateItemCommands(lsvSystem)
     End Sub
 End Class
